@@ -1,0 +1,64 @@
+using System;
+using System.Windows.Forms;
+using System.Drawing;
+
+namespace ToolbarButton
+{
+    public partial class GoodButton : Label
+    {
+        public GoodButton()
+        {
+            MouseLeave += new System.EventHandler(GoodButton_MouseLeave);
+            MouseEnter += new System.EventHandler(GoodButton_MouseEnter);
+            Paint += new System.Windows.Forms.PaintEventHandler(GoodButton_Paint);
+            // Start unhovered, so the first paint draws the transparent look.
+            this.amir = false;
+            // This call is required by the Windows Form Designer.
+            InitializeComponent();
+        }
+        //Control overrides dispose to clean up the component list.
+        protected override void Dispose(bool disposing)
+        {
+            // components may be null, so it is checked before disposal.
+            if (disposing)
+                if (components != null)
+                    components.Dispose();
+            base.Dispose(disposing);
+        }
+        //Required by the Windows Form Designer
+        private void InitializeComponent()
+        {
+            this.BackColor = Color.Transparent;
+            this.FlatStyle = FlatStyle.Flat;
+            this.ForeColor = Color.Black;
+        }
+        void GoodButton_MouseLeave(object sender, EventArgs e)
+        {
+            this.amir = false;
+            this.Refresh();
+        }
+        void GoodButton_MouseEnter(object sender, EventArgs e)
+        {
+            this.amir = true;
+            // Refresh repaints at once, so Paint sees the new amir value immediately instead of
+            // waiting for a later invalidation.
+            this.Refresh();
+        }
+        void GoodButton_Paint(object sender, PaintEventArgs e)
+        {
+            Graphics g = e.Graphics;
+            // amir is true only between MouseEnter and MouseLeave, so the blue border and
+            // background show only while the pointer is over the control.
+            if (amir)//mouse entered
+            {
+                ControlPaint.DrawBorder(g, e.ClipRectangle, Color.FromArgb(49, 106, 197), ButtonBorderStyle.Solid);
+                this.BackColor = Color.FromArgb(193, 210, 238);
+            }
+            else 
+            {
+                ControlPaint.DrawBorder(g, e.ClipRectangle, Color.Transparent, ButtonBorderStyle.Solid);
+                this.BackColor = Color.Transparent;
+            }
+        }
+    }
+}
