@@ -2521,9 +2521,9 @@ namespace AxXpdfViewer
 			{
 				throw new AxHost.InvalidActiveXStateException("set_matteColor", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			// This writes the control's matteColor property directly, and the getter below reads
-			// the same property.
-			ocx.matteColor = color;
+			// This calls the control's set_matteColor, and the getter below calls get_matteColor,
+			// the two halves of the same property.
+			ocx.set_matteColor(color);
 		}
 
 		public virtual int get_matteColor()
@@ -2532,7 +2532,7 @@ namespace AxXpdfViewer
 			{
 				throw new AxHost.InvalidActiveXStateException("get_matteColor", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			return ocx.matteColor;
+			return ocx.get_matteColor();
 		}
 	}
 }

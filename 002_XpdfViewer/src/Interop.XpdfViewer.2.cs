@@ -4,11 +4,10 @@ namespace XpdfViewer
     
     
     /// <summary>
-    /// TypeLibType 16 marks each delegate as hidden in the type library. ComVisible(false) keeps
+    /// ComVisible(false) keeps
     /// these managed handler types out of COM, because only the host subscribes with them and the
     /// control never sees them.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_pageChangeEventHandler();
     
@@ -16,7 +15,6 @@ namespace XpdfViewer
     /// The page argument uses the same int type as the page parameters of the other events, so a
     /// handler can pass it straight to page-based calls.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_midPageChangeEventHandler([System.Runtime.InteropServices.InAttribute()] int page);
     
@@ -24,18 +22,15 @@ namespace XpdfViewer
     /// The keycode and shift values arrive as 16-bit shorts to match the dispatch signature.
     /// Widening them to int here breaks the binding to KeyDown at DispId 2.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_KeyDownEventHandler([System.Runtime.InteropServices.InAttribute()] short keycode, [System.Runtime.InteropServices.InAttribute()] short shift);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_KeyUpEventHandler([System.Runtime.InteropServices.InAttribute()] short keycode, [System.Runtime.InteropServices.InAttribute()] short shift);
     
     /// <summary>
     /// KeyPress reports a single short keyascii with no shift state, unlike KeyDown and KeyUp.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_KeyPressEventHandler([System.Runtime.InteropServices.InAttribute()] short keyascii);
     
@@ -44,7 +39,6 @@ namespace XpdfViewer
     /// between shift and x, so the argument order differs and the two kinds of handler cannot be
     /// swapped.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseDownEventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
@@ -52,15 +46,12 @@ namespace XpdfViewer
     /// The parameter order is button, shift, page, x, y. It must match MouseDown2 at DispId 11
     /// position by position, because dispatch arguments are bound by position.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseDown2EventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] int page, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseUpEventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseUp2EventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] int page, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
@@ -68,11 +59,9 @@ namespace XpdfViewer
     /// Both strings are BSTRs that the interop layer converts into managed strings for the handler.
     /// The page int comes after the two strings.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_linkClickEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string linkType, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string dest, [System.Runtime.InteropServices.InAttribute()] int page);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_selectDoneEventHandler();
     
@@ -81,11 +70,9 @@ namespace XpdfViewer
     /// value regionSelected at DispId 16 passes, and the same shape is used by regionChanged at
     /// DispId 17.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_regionSelectedEventHandler(int regionHandle);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_regionChangedEventHandler(int regionHandle);
     
@@ -93,7 +80,6 @@ namespace XpdfViewer
     /// printStatus passes nextPage along with the firstPage..lastPage range, so a handler can work
     /// out progress from these three ints.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_printStatusEventHandler([System.Runtime.InteropServices.InAttribute()] int nextPage, [System.Runtime.InteropServices.InAttribute()] int firstPage, [System.Runtime.InteropServices.InAttribute()] int lastPage);
     
@@ -101,7 +87,6 @@ namespace XpdfViewer
     /// The dc is passed as a 32-bit int rather than an IntPtr. pageNum, the page size and the
     /// horizontal and vertical DPI come with it, all as ints.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_printGDIOverlayEventHandler([System.Runtime.InteropServices.InAttribute()] int dc, [System.Runtime.InteropServices.InAttribute()] int pageNum, [System.Runtime.InteropServices.InAttribute()] int pageWidth, [System.Runtime.InteropServices.InAttribute()] int pageHeight, [System.Runtime.InteropServices.InAttribute()] int hDPI, [System.Runtime.InteropServices.InAttribute()] int vDPI);
     
@@ -109,7 +94,6 @@ namespace XpdfViewer
     /// redraw passes a dc followed by the left, top, right and bottom of the area as ints, in that
     /// order, matching DispId 14.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_redrawEventHandler([System.Runtime.InteropServices.InAttribute()] int dc, [System.Runtime.InteropServices.InAttribute()] int left, [System.Runtime.InteropServices.InAttribute()] int top, [System.Runtime.InteropServices.InAttribute()] int right, [System.Runtime.InteropServices.InAttribute()] int bottom);
     
@@ -117,22 +101,18 @@ namespace XpdfViewer
     /// MouseDoubleClick2 exists only in the form with a page argument; there is no plain
     /// double-click event here.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseDoubleClick2EventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] int page, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseMoveEventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseMove2EventHandler([System.Runtime.InteropServices.InAttribute()] short button, [System.Runtime.InteropServices.InAttribute()] short shift, [System.Runtime.InteropServices.InAttribute()] int page, [System.Runtime.InteropServices.InAttribute()] double x, [System.Runtime.InteropServices.InAttribute()] double y);
     
     /// <summary>
     /// MouseWheel carries a single int distance with no button, shift or position.
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_MouseWheelEventHandler([System.Runtime.InteropServices.InAttribute()] int distance);
     
@@ -264,5 +244,56 @@ namespace XpdfViewer
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(14)]
         void redraw([System.Runtime.InteropServices.InAttribute()] int dc, [System.Runtime.InteropServices.InAttribute()] int left, [System.Runtime.InteropServices.InAttribute()] int top, [System.Runtime.InteropServices.InAttribute()] int right, [System.Runtime.InteropServices.InAttribute()] int bottom);
+    }
+    
+    /// <summary>
+    /// The managed face of IXpdfViewerEvents: one event a callback, typed by the delegates above.
+    /// The runtime hands a subscription to IXpdfViewerEvents_EventProvider, which connects it to
+    /// the control's connection point.
+    /// </summary>
+    [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(IXpdfViewerEvents), typeof(IXpdfViewerEvents_EventProvider))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public interface IXpdfViewerEvents_Event
+    {
+        event IXpdfViewerEvents_pageChangeEventHandler pageChange;
+        
+        event IXpdfViewerEvents_midPageChangeEventHandler midPageChange;
+        
+        event IXpdfViewerEvents_KeyDownEventHandler KeyDown;
+        
+        event IXpdfViewerEvents_KeyUpEventHandler KeyUp;
+        
+        event IXpdfViewerEvents_KeyPressEventHandler KeyPress;
+        
+        event IXpdfViewerEvents_MouseDownEventHandler MouseDown;
+        
+        event IXpdfViewerEvents_MouseDown2EventHandler MouseDown2;
+        
+        event IXpdfViewerEvents_MouseUpEventHandler MouseUp;
+        
+        event IXpdfViewerEvents_MouseUp2EventHandler MouseUp2;
+        
+        event IXpdfViewerEvents_MouseDoubleClick2EventHandler MouseDoubleClick2;
+        
+        event IXpdfViewerEvents_MouseMoveEventHandler MouseMove;
+        
+        event IXpdfViewerEvents_MouseMove2EventHandler MouseMove2;
+        
+        event IXpdfViewerEvents_MouseWheelEventHandler MouseWheel;
+        
+        event IXpdfViewerEvents_linkClickEventHandler linkClick;
+        
+        event IXpdfViewerEvents_selectDoneEventHandler selectDone;
+        
+        event IXpdfViewerEvents_regionSelectedEventHandler regionSelected;
+        
+        event IXpdfViewerEvents_regionChangedEventHandler regionChanged;
+        
+        event IXpdfViewerEvents_printStatusEventHandler printStatus;
+        
+        event IXpdfViewerEvents_printGDIOverlayEventHandler printGDIOverlay;
+        
+        event IXpdfViewerEvents_redrawEventHandler redraw;
     }
 }

@@ -224,5 +224,140 @@ namespace XpdfViewer
 		public virtual extern string getEmbeddedFileName([In] int idx);
 		[DispId(0x97), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		public virtual extern void saveEmbeddedFile([In] int idx, [In, MarshalAs(UnmanagedType.BStr)] string fileName);
+
+
+		// Properties
+		[DispId(1)]
+		public virtual extern bool enableHyperlinks { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(2)]
+		public virtual extern bool enableSelect { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(72)]
+		public virtual extern bool enableBeeps { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(55)]
+		public virtual extern bool enableKeyEvents { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(69)]
+		public virtual extern bool keyPassthrough { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(56)]
+		public virtual extern bool enableMouseEvents { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(109)]
+		public virtual extern short enableMouseBtnEvents { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(110)]
+		public virtual extern bool enableMouseMoveEvents { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(143)]
+		public virtual extern bool enableMouseWheelEvents { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(62)]
+		public virtual extern bool showScrollbars { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(93)]
+		public virtual extern bool showBorder { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(122)]
+		public virtual extern bool showPasswordDialog { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(95)]
+		public virtual extern bool reverseVideo { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(103), ComAliasName("stdole.IPicture")]
+		public virtual extern stdole.IPicture mouseCursor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: MarshalAs(UnmanagedType.Interface)] set; }
+		[DispId(142), ComAliasName("stdole.IPicture")]
+		public virtual extern stdole.IPicture mouseLinkCursor { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: MarshalAs(UnmanagedType.Interface)] set; }
+		[DispId(104)]
+		public virtual extern bool incrementalHTTP { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(117)]
+		public virtual extern int windowHandle { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(6)]
+		public virtual extern int numPages { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(7)]
+		public virtual extern int currentPage { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(79)]
+		public virtual extern int scrollX { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(80)]
+		public virtual extern int scrollY { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(14)]
+		public virtual extern double zoom { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(70)]
+		public virtual extern double zoomPercent { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(17)]
+		public virtual extern double zoomPage { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(18)]
+		public virtual extern double zoomWidth { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(19)]
+		public virtual extern int rotate { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(92)]
+		public virtual extern bool continuousMode { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(106)]
+		public virtual extern bool enableRedraw { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(24)]
+		public virtual extern int numRegions { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(53)]
+		public virtual extern bool okToPrint { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(57)]
+		public virtual extern bool shrinkToPrintable { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(121)]
+		public virtual extern int printForceGDI { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(83)]
+		public virtual extern bool printRawSpoolFile { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(119)]
+		public virtual extern bool printForceMono { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] set; }
+		[DispId(71)]
+		public virtual extern int printOverlayUnder { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(127)]
+		public virtual extern int imageMono { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(128)]
+		public virtual extern int imageGray { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(129)]
+		public virtual extern int imageRGB { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(32)]
+		public virtual extern bool okToExtractText { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(33)]
+		public virtual extern string textEncoding { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: MarshalAs(UnmanagedType.BStr)] set; }
+		[DispId(100)]
+		public virtual extern int find2Backward { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(101)]
+		public virtual extern int find2CaseSensitive { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(102)]
+		public virtual extern int find2Next { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(105)]
+		public virtual extern int find2OnePageOnly { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(43)]
+		public virtual extern int errOpenFile { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(44)]
+		public virtual extern int errBadCatalog { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(45)]
+		public virtual extern int errDamaged { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(46)]
+		public virtual extern int errEncrypted { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(47)]
+		public virtual extern int errHighlightFile { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(48)]
+		public virtual extern int errBadPrinter { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(49)]
+		public virtual extern int errPrinting { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(50)]
+		public virtual extern int errPermission { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(54)]
+		public virtual extern int errBadPageNum { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(88)]
+		public virtual extern int errFileIO { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+		[DispId(132)]
+		public virtual extern int errBusy { [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+
+		// Events
+		public virtual extern event IXpdfViewerEvents_pageChangeEventHandler pageChange;
+		public virtual extern event IXpdfViewerEvents_midPageChangeEventHandler midPageChange;
+		public virtual extern event IXpdfViewerEvents_KeyDownEventHandler KeyDown;
+		public virtual extern event IXpdfViewerEvents_KeyUpEventHandler KeyUp;
+		public virtual extern event IXpdfViewerEvents_KeyPressEventHandler KeyPress;
+		public virtual extern event IXpdfViewerEvents_MouseDownEventHandler MouseDown;
+		public virtual extern event IXpdfViewerEvents_MouseDown2EventHandler MouseDown2;
+		public virtual extern event IXpdfViewerEvents_MouseUpEventHandler MouseUp;
+		public virtual extern event IXpdfViewerEvents_MouseUp2EventHandler MouseUp2;
+		public virtual extern event IXpdfViewerEvents_MouseDoubleClick2EventHandler MouseDoubleClick2;
+		public virtual extern event IXpdfViewerEvents_MouseMoveEventHandler MouseMove;
+		public virtual extern event IXpdfViewerEvents_MouseMove2EventHandler MouseMove2;
+		public virtual extern event IXpdfViewerEvents_MouseWheelEventHandler MouseWheel;
+		public virtual extern event IXpdfViewerEvents_linkClickEventHandler linkClick;
+		public virtual extern event IXpdfViewerEvents_selectDoneEventHandler selectDone;
+		public virtual extern event IXpdfViewerEvents_regionSelectedEventHandler regionSelected;
+		public virtual extern event IXpdfViewerEvents_regionChangedEventHandler regionChanged;
+		public virtual extern event IXpdfViewerEvents_printStatusEventHandler printStatus;
+		public virtual extern event IXpdfViewerEvents_printGDIOverlayEventHandler printGDIOverlay;
+		public virtual extern event IXpdfViewerEvents_redrawEventHandler redraw;
 	}
 }

@@ -226,4 +226,287 @@ namespace XpdfViewer {
 			this.m_pageChangeDelegate = null;
 		}
 	}
+	
+	/// <summary>
+	/// Connects the handlers of IXpdfViewerEvents_Event to the control. Each handler gets a sink of
+	/// its own, advised on the control's connection point for IXpdfViewerEvents; removing the
+	/// handler unadvises that sink, and disposing the provider unadvises every sink left.
+	/// </summary>
+	internal sealed class IXpdfViewerEvents_EventProvider : IXpdfViewerEvents_Event, System.IDisposable {
+		
+		private System.Runtime.InteropServices.ComTypes.IConnectionPointContainer m_ConnectionPointContainer;
+		
+		/// <summary>
+		/// Found on the first handler added, together with the list of sinks advised on it.
+		/// </summary>
+		private System.Runtime.InteropServices.ComTypes.IConnectionPoint m_ConnectionPoint;
+		
+		private System.Collections.Generic.List<IXpdfViewerEvents_SinkHelper> m_aEventSinkHelpers;
+		
+		public IXpdfViewerEvents_EventProvider(object pointContainer) {
+			this.m_ConnectionPointContainer = ((System.Runtime.InteropServices.ComTypes.IConnectionPointContainer)(pointContainer));
+		}
+		
+		private void Init() {
+			System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
+			System.Guid eventsGuid = typeof(IXpdfViewerEvents).GUID;
+			this.m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out connectionPoint);
+			this.m_ConnectionPoint = connectionPoint;
+			this.m_aEventSinkHelpers = new System.Collections.Generic.List<IXpdfViewerEvents_SinkHelper>();
+		}
+		
+		private void Advise(IXpdfViewerEvents_SinkHelper sinkHelper) {
+			lock (this) {
+				if ((this.m_ConnectionPoint == null)) {
+					this.Init();
+				}
+				int cookie = 0;
+				this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
+				sinkHelper.m_dwCookie = cookie;
+				this.m_aEventSinkHelpers.Add(sinkHelper);
+			}
+		}
+		
+		/// <summary>
+		/// Unadvises and forgets the first sink that holds the handler; a handler never added
+		/// changes nothing.
+		/// </summary>
+		private void Unadvise(System.Predicate<IXpdfViewerEvents_SinkHelper> holdsHandler) {
+			lock (this) {
+				int index = ((this.m_aEventSinkHelpers == null) ? -1 : this.m_aEventSinkHelpers.FindIndex(holdsHandler));
+				if ((index >= 0)) {
+					IXpdfViewerEvents_SinkHelper sinkHelper = this.m_aEventSinkHelpers[index];
+					this.m_aEventSinkHelpers.RemoveAt(index);
+					this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+				}
+			}
+		}
+		
+		private void UnadviseAll() {
+			lock (this) {
+				if ((this.m_aEventSinkHelpers != null)) {
+					foreach (IXpdfViewerEvents_SinkHelper sinkHelper in this.m_aEventSinkHelpers) {
+						this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+					}
+					this.m_aEventSinkHelpers.Clear();
+				}
+			}
+		}
+		
+		public event IXpdfViewerEvents_pageChangeEventHandler pageChange {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_pageChangeDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_pageChangeDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_midPageChangeEventHandler midPageChange {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_midPageChangeDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_midPageChangeDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_KeyDownEventHandler KeyDown {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_KeyDownDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_KeyDownDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_KeyUpEventHandler KeyUp {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_KeyUpDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_KeyUpDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_KeyPressEventHandler KeyPress {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_KeyPressDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_KeyPressDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseDownEventHandler MouseDown {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseDownDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseDownDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseDown2EventHandler MouseDown2 {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseDown2Delegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseDown2Delegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseUpEventHandler MouseUp {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseUpDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseUpDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseUp2EventHandler MouseUp2 {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseUp2Delegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseUp2Delegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseDoubleClick2EventHandler MouseDoubleClick2 {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseDoubleClick2Delegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseDoubleClick2Delegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseMoveEventHandler MouseMove {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseMoveDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseMoveDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseMove2EventHandler MouseMove2 {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseMove2Delegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseMove2Delegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_MouseWheelEventHandler MouseWheel {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_MouseWheelDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_MouseWheelDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_linkClickEventHandler linkClick {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_linkClickDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_linkClickDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_selectDoneEventHandler selectDone {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_selectDoneDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_selectDoneDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_regionSelectedEventHandler regionSelected {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_regionSelectedDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_regionSelectedDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_regionChangedEventHandler regionChanged {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_regionChangedDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_regionChangedDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_printStatusEventHandler printStatus {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_printStatusDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_printStatusDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_printGDIOverlayEventHandler printGDIOverlay {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_printGDIOverlayDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_printGDIOverlayDelegate == value));
+			}
+		}
+				public event IXpdfViewerEvents_redrawEventHandler redraw {
+			add {
+				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
+				sinkHelper.m_redrawDelegate = value;
+				this.Advise(sinkHelper);
+			}
+			remove {
+				this.Unadvise(sinkHelper => (sinkHelper.m_redrawDelegate == value));
+			}
+		}
+		public void Dispose() {
+			this.UnadviseAll();
+			System.GC.SuppressFinalize(this);
+		}
+		
+		/// <summary>
+		/// The control may already be gone when the finalizer runs, so a failure here is dropped.
+		/// </summary>
+		~IXpdfViewerEvents_EventProvider() {
+			try {
+				this.UnadviseAll();
+			}
+			catch (System.Exception) {
+			}
+		}
+	}
 }

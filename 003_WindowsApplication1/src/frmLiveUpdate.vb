@@ -361,9 +361,9 @@ Public Class frmLiveUpdate
             oCryptic = New System.Security.Cryptography.RijndaelManaged()                           'Create Rijndael Algorithm Class
 
             'Create Crypto Stream that transforms a stream using the decryption
-            oCrypto = New Security.Cryptography.CryptoStream(oReader, _
+            oCrypto = New System.Security.Cryptography.CryptoStream(oReader, _
                         oCryptic.CreateDecryptor(aBytes, aBytes), _
-                        Security.Cryptography.CryptoStreamMode.Read)
+                        System.Security.Cryptography.CryptoStreamMode.Read)
 
             iCount = oCrypto.ReadByte()
             While (iCount <> -1)

@@ -6,6 +6,10 @@ namespace ToolbarButton
 {
     public partial class GoodButton : Label
     {
+        // True while the pointer is over the button; Paint draws the highlight from it.
+        private bool amir;
+        //Required by the Windows Form Designer
+        private System.ComponentModel.IContainer components = null;
         public GoodButton()
         {
             MouseLeave += new System.EventHandler(GoodButton_MouseLeave);
