@@ -268,12 +268,12 @@ namespace XpdfViewer {
 		}
 		
 		/// <summary>
-		/// Unadvises and forgets the first sink that holds the handler; a handler never added
-		/// changes nothing.
+		/// Unadvises and forgets the first sink whose field (read by handlerOf) holds the handler; a
+		/// null handler, or one never added, changes nothing.
 		/// </summary>
-		private void Unadvise(System.Predicate<IXpdfViewerEvents_SinkHelper> holdsHandler) {
+		private void Unadvise(System.Delegate handler, System.Func<IXpdfViewerEvents_SinkHelper, System.Delegate> handlerOf) {
 			lock (this) {
-				int index = ((this.m_aEventSinkHelpers == null) ? -1 : this.m_aEventSinkHelpers.FindIndex(holdsHandler));
+				int index = (((handler == null) || (this.m_aEventSinkHelpers == null)) ? -1 : this.m_aEventSinkHelpers.FindIndex(sinkHelper => (handlerOf(sinkHelper) == handler)));
 				if ((index >= 0)) {
 					IXpdfViewerEvents_SinkHelper sinkHelper = this.m_aEventSinkHelpers[index];
 					this.m_aEventSinkHelpers.RemoveAt(index);
@@ -300,199 +300,219 @@ namespace XpdfViewer {
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_pageChangeDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_pageChangeDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_midPageChangeEventHandler midPageChange {
+		
+		public event IXpdfViewerEvents_midPageChangeEventHandler midPageChange {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_midPageChangeDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_midPageChangeDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_midPageChangeDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_KeyDownEventHandler KeyDown {
+		
+		public event IXpdfViewerEvents_KeyDownEventHandler KeyDown {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_KeyDownDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_KeyDownDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_KeyDownDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_KeyUpEventHandler KeyUp {
+		
+		public event IXpdfViewerEvents_KeyUpEventHandler KeyUp {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_KeyUpDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_KeyUpDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_KeyUpDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_KeyPressEventHandler KeyPress {
+		
+		public event IXpdfViewerEvents_KeyPressEventHandler KeyPress {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_KeyPressDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_KeyPressDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_KeyPressDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseDownEventHandler MouseDown {
+		
+		public event IXpdfViewerEvents_MouseDownEventHandler MouseDown {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseDownDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseDownDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseDownDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseDown2EventHandler MouseDown2 {
+		
+		public event IXpdfViewerEvents_MouseDown2EventHandler MouseDown2 {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseDown2Delegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseDown2Delegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseDown2Delegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseUpEventHandler MouseUp {
+		
+		public event IXpdfViewerEvents_MouseUpEventHandler MouseUp {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseUpDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseUpDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseUpDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseUp2EventHandler MouseUp2 {
+		
+		public event IXpdfViewerEvents_MouseUp2EventHandler MouseUp2 {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseUp2Delegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseUp2Delegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseUp2Delegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseDoubleClick2EventHandler MouseDoubleClick2 {
+		
+		public event IXpdfViewerEvents_MouseDoubleClick2EventHandler MouseDoubleClick2 {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseDoubleClick2Delegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseDoubleClick2Delegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseDoubleClick2Delegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseMoveEventHandler MouseMove {
+		
+		public event IXpdfViewerEvents_MouseMoveEventHandler MouseMove {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseMoveDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseMoveDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseMoveDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseMove2EventHandler MouseMove2 {
+		
+		public event IXpdfViewerEvents_MouseMove2EventHandler MouseMove2 {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseMove2Delegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseMove2Delegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseMove2Delegate);
 			}
 		}
-				public event IXpdfViewerEvents_MouseWheelEventHandler MouseWheel {
+		
+		public event IXpdfViewerEvents_MouseWheelEventHandler MouseWheel {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_MouseWheelDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_MouseWheelDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_MouseWheelDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_linkClickEventHandler linkClick {
+		
+		public event IXpdfViewerEvents_linkClickEventHandler linkClick {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_linkClickDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_linkClickDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_linkClickDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_selectDoneEventHandler selectDone {
+		
+		public event IXpdfViewerEvents_selectDoneEventHandler selectDone {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_selectDoneDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_selectDoneDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_selectDoneDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_regionSelectedEventHandler regionSelected {
+		
+		public event IXpdfViewerEvents_regionSelectedEventHandler regionSelected {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_regionSelectedDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_regionSelectedDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_regionSelectedDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_regionChangedEventHandler regionChanged {
+		
+		public event IXpdfViewerEvents_regionChangedEventHandler regionChanged {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_regionChangedDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_regionChangedDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_regionChangedDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_printStatusEventHandler printStatus {
+		
+		public event IXpdfViewerEvents_printStatusEventHandler printStatus {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_printStatusDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_printStatusDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_printStatusDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_printGDIOverlayEventHandler printGDIOverlay {
+		
+		public event IXpdfViewerEvents_printGDIOverlayEventHandler printGDIOverlay {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_printGDIOverlayDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_printGDIOverlayDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_printGDIOverlayDelegate);
 			}
 		}
-				public event IXpdfViewerEvents_redrawEventHandler redraw {
+		
+		public event IXpdfViewerEvents_redrawEventHandler redraw {
 			add {
 				IXpdfViewerEvents_SinkHelper sinkHelper = new IXpdfViewerEvents_SinkHelper();
 				sinkHelper.m_redrawDelegate = value;
 				this.Advise(sinkHelper);
 			}
 			remove {
-				this.Unadvise(sinkHelper => (sinkHelper.m_redrawDelegate == value));
+				this.Unadvise(value, sinkHelper => sinkHelper.m_redrawDelegate);
 			}
 		}
+		
 		public void Dispose() {
 			this.UnadviseAll();
 			System.GC.SuppressFinalize(this);

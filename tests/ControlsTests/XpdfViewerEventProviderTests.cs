@@ -28,7 +28,7 @@ namespace ControlsTests
         }
 
         [Fact]
-        public void RemovingOneHandlerKeepsTheOthersAndDisposeUnadvisesTheRest()
+        public void RemovingAHandlerUnadvisesOnlyItsSinkAndDisposeUnadvisesTheRest()
         {
             var control = new ViewerConnectionPoint();
             var provider = new IXpdfViewerEvents_EventProvider(control);
@@ -40,6 +40,7 @@ namespace ControlsTests
             provider.KeyDown += (keycode, shift) => seen.Add("KeyDown " + keycode + " " + shift);
 
             provider.pageChange -= first;
+            provider.pageChange -= null;
             control.Fire(sink => sink.pageChange());
             control.Fire(sink => sink.KeyDown(13, 1));
             Assert.Equal(new[] { "second", "KeyDown 13 1" }, seen);
