@@ -128,6 +128,7 @@ Public Class frmLiveUpdate
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         ProgressBar1.Value = ProgressBar1.Maximum
@@ -192,32 +193,35 @@ Public Class frmLiveUpdate
         Dim oZipEntiry As ZipEntry
         Dim oZipFile As ICSharpCode.SharpZipLib.Zip.ZipFile = New ICSharpCode.SharpZipLib.Zip.ZipFile(sFilePath)
 
-        For Each oZipEntiry In oZipFile
+        Try
+            For Each oZipEntiry In oZipFile
 
-            If oZipEntiry.IsDirectory Then
-                ' if there is a directory we do not need it.
-            Else
-                'for files we need to.
-                Dim oStream As System.IO.Stream
-                Dim sTempFilePath As String
+                If oZipEntiry.IsDirectory Then
+                    ' if there is a directory we do not need it.
+                Else
+                    'for files we need to.
+                    Dim oStream As System.IO.Stream
+                    Dim sTempFilePath As String
 
-                oStream = oZipFile.GetInputStream(oZipEntiry)
-                sTempFilePath = sInstallPath + "\" + oZipEntiry.Name.ToString().Replace("/", "\")
+                    oStream = oZipFile.GetInputStream(oZipEntiry)
+                    sTempFilePath = sInstallPath + "\" + oZipEntiry.Name.ToString().Replace("/", "\")
 
-                If IsInsideFolder(sTempFilePath, sInstallPath) Then
-                    MakeFolders(oZipEntiry.Name, sInstallPath)
-                    Dim lFileSize As Long = MakeFile(oStream, sTempFilePath)
+                    If IsInsideFolder(sTempFilePath, sInstallPath) Then
+                        MakeFolders(oZipEntiry.Name, sInstallPath)
+                        Dim lFileSize As Long = MakeFile(oStream, sTempFilePath)
 
-                    If _iContentLength > ProgressBar1.Value + lFileSize Then
-                        ProgressBar1.Value += lFileSize
+                        If _iContentLength > ProgressBar1.Value + lFileSize Then
+                            ProgressBar1.Value += lFileSize
+                        End If
                     End If
+
+                    oStream.Close()
+                    Application.DoEvents()
                 End If
-
-                Application.DoEvents()
-            End If
-        Next
-
-        oZipFile.Close()
+            Next
+        Finally
+            oZipFile.Close()
+        End Try
         ProgressBar1.Value = 0
 
     End Sub
@@ -272,16 +276,18 @@ Public Class frmLiveUpdate
 
         Dim DataBuffer1(2048) As Byte
 
-        Do
-            iCurrentSize = oStream.Read(DataBuffer1, 0, iReadSize)
+        Try
+            Do
+                iCurrentSize = oStream.Read(DataBuffer1, 0, iReadSize)
 
-            If iCurrentSize <= 0 Then Exit Do
+                If iCurrentSize <= 0 Then Exit Do
 
-            oFile.Write(DataBuffer1, 0, iCurrentSize)
-            lFileSize += iCurrentSize
-        Loop
-
-        oFile.Close()
+                oFile.Write(DataBuffer1, 0, iCurrentSize)
+                lFileSize += iCurrentSize
+            Loop
+        Finally
+            oFile.Close()
+        End Try
 
         Return lFileSize
 
@@ -311,10 +317,10 @@ Public Class frmLiveUpdate
                 _oWebClient.Dispose()
 
                 'reset ProgressBar1.Value to begin from 0
-                ProgressBar1.Value = 0
+                Me.Invoke(New MethodInvoker(Sub() ProgressBar1.Value = 0))
 
-                'continue bu uncompressing the file
-                ContinueInstall()
+                'continue bu uncompressing the file, at the UI thread
+                Me.Invoke(New MethodInvoker(AddressOf ContinueInstall))
                 Exit Sub
             End If
 
@@ -332,6 +338,9 @@ Public Class frmLiveUpdate
             'Begin next read
             _oStream.BeginRead(_DataBuffer, 0, 8192, AddressOf AsynDownload, Nothing)
         Catch ex As Exception
+            _oStream.Close()
+            _oFile.Close()
+            _oWebClient.Dispose()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -401,6 +410,7 @@ Public Class frmLiveUpdate
             Next
         Catch ex As Exception
             MsgBox(vbCr & " .کاربر گرامی جهت بروزرسانی نرم افزار دسترسی شما باید از نوع مدیر سیستم باشد   " & vbCr & vbCr & "  .لطفا با مدیر سیستم تماس حاصل فرمایید    " & vbCr & vbCr & " .با تشکر    " & vbCr, MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxRight, "کتابخانه الکترونیکی بهــاور")
+            Throw
         End Try
 
         'copy all directories

@@ -55,12 +55,12 @@ namespace ToolbarButton
             // background show only while the pointer is over the control.
             if (amir)//mouse entered
             {
-                ControlPaint.DrawBorder(g, e.ClipRectangle, Color.FromArgb(49, 106, 197), ButtonBorderStyle.Solid);
+                ControlPaint.DrawBorder(g, this.ClientRectangle, Color.FromArgb(49, 106, 197), ButtonBorderStyle.Solid);
                 this.BackColor = Color.FromArgb(193, 210, 238);
             }
             else 
             {
-                ControlPaint.DrawBorder(g, e.ClipRectangle, Color.Transparent, ButtonBorderStyle.Solid);
+                ControlPaint.DrawBorder(g, this.ClientRectangle, Color.Transparent, ButtonBorderStyle.Solid);
                 this.BackColor = Color.Transparent;
             }
         }

@@ -23,10 +23,21 @@ Public Class UpdaterTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AFileThatCannotBeReplacedStopsTheUpdateBeforeTheProgramIsStarted()
+        Dim sFolder As String = RunUpdate(MakeZip("readme.txt", "new readme"), "readme.txt")
+        Try
+            Assert.False(File.Exists(Path.Combine(sFolder, "app", "stand-in-started.txt")), "the half-updated program was started")
+        Finally
+            Directory.Delete(sFolder, True)
+        End Try
+    End Sub
+
     ' Copies the built updater and the stand-in into a new folder's app\, serves the zip from
     ' 127.0.0.1 and runs the updater under Mono from app\ until it exits by itself; its temporary
-    ' files go to the folder's tmp\. Returns the folder.
-    Private Function RunUpdate(ByVal aZip As Byte()) As String
+    ' files go to the folder's tmp\. Returns the folder. A sLocked file is put in app\ first and made
+    ' immutable; then each message box is answered, and an updater still open after that is closed.
+    Private Function RunUpdate(ByVal aZip As Byte(), Optional ByVal sLocked As String = Nothing) As String
         Dim sTestBin As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar)
         Dim sConfiguration As String = Path.GetFileName(Path.GetDirectoryName(sTestBin))
         Dim sRoot As String = Path.GetFullPath(Path.Combine(sTestBin, "..", "..", "..", "..", ".."))
@@ -38,6 +49,10 @@ Public Class UpdaterTests
             File.Copy(sFile, Path.Combine(sApp, Path.GetFileName(sFile)))
         Next
         File.Copy(Path.Combine(sRoot, "stubs", "Soldavik", "bin", sConfiguration, "net48", "Soldavik.exe"), Path.Combine(sApp, "Soldavik.exe"))
+        If sLocked IsNot Nothing Then
+            File.WriteAllText(Path.Combine(sApp, sLocked), "old")
+            RunTool("chattr", "+i " & Path.Combine(sApp, sLocked))
+        End If
 
         Dim iPort As Integer = FreePort()
         Dim oListener As New HttpListener()
@@ -53,16 +68,27 @@ Public Class UpdaterTests
             oStart.EnvironmentVariables("MONO_IOMAP") = "all"
             oStart.EnvironmentVariables("TMPDIR") = Path.Combine(sFolder, "tmp")
             Using oUpdater As Process = Process.Start(oStart)
-                If Not oUpdater.WaitForExit(60000) Then
+                If sLocked IsNot Nothing Then
+                    For i As Integer = 1 To 15
+                        If oUpdater.WaitForExit(1000) Then Exit For
+                        RunTool("xdotool", "key Return")
+                    Next
+                    If Not oUpdater.HasExited Then oUpdater.Kill()
+                ElseIf Not oUpdater.WaitForExit(60000) Then
                     oUpdater.Kill()
                     Assert.Fail("the updater did not exit by itself")
                 End If
             End Using
         Finally
             oListener.Stop()
+            If sLocked IsNot Nothing Then RunTool("chattr", "-i " & Path.Combine(sApp, sLocked))
         End Try
         Return sFolder
     End Function
+
+    Private Shared Sub RunTool(ByVal sFile As String, ByVal sArguments As String)
+        Process.Start(New ProcessStartInfo(sFile, sArguments) With {.UseShellExecute = False}).WaitForExit()
+    End Sub
 
     Private Shared Sub Serve(ByVal oListener As HttpListener, ByVal aZip As Byte())
         Try
