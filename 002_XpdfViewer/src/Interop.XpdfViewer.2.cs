@@ -4,9 +4,8 @@ namespace XpdfViewer
     
     
     /// <summary>
-    /// ComVisible(false) keeps
-    /// these managed handler types out of COM, because only the host subscribes with them and the
-    /// control never sees them.
+    /// ComVisible(false) keeps these managed handler types out of COM, because only the host
+    /// subscribes with them and the control never sees them.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public delegate void IXpdfViewerEvents_pageChangeEventHandler();
