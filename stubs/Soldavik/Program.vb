@@ -1,4 +1,4 @@
-' Stand-in for the updated program that the updater (003_WindowsApplication1) starts when an
+' Stand-in for the updated program that the updater (WindowsApplication1) starts when an
 ' update is complete. That program is not part of this project: this one only records that it
 ' was started, one line into stand-in-started.txt in its current folder, and exits.
 Module Program

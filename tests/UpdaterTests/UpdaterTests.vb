@@ -45,7 +45,7 @@ Public Class UpdaterTests
         Dim sApp As String = Path.Combine(sFolder, "app")
         Directory.CreateDirectory(Path.Combine(sFolder, "tmp"))
         Directory.CreateDirectory(sApp)
-        For Each sFile As String In Directory.GetFiles(Path.Combine(sRoot, "003_WindowsApplication1", "src", "bin", sConfiguration, "net48"))
+        For Each sFile As String In Directory.GetFiles(Path.Combine(sRoot, "WindowsApplication1", "bin", sConfiguration, "net48"))
             File.Copy(sFile, Path.Combine(sApp, Path.GetFileName(sFile)))
         Next
         File.Copy(Path.Combine(sRoot, "stubs", "Soldavik", "bin", sConfiguration, "net48", "Soldavik.exe"), Path.Combine(sApp, "Soldavik.exe"))
