@@ -7,7 +7,7 @@ namespace ToolbarButton
     public partial class GoodButton : Label
     {
         // True while the pointer is over the button; Paint draws the highlight from it.
-        private bool amir;
+        private bool mouseOver;
         //Required by the Windows Form Designer
         private System.ComponentModel.IContainer components = null;
         public GoodButton()
@@ -16,7 +16,7 @@ namespace ToolbarButton
             MouseEnter += new System.EventHandler(GoodButton_MouseEnter);
             Paint += new System.Windows.Forms.PaintEventHandler(GoodButton_Paint);
             // Start unhovered, so the first paint draws the transparent look.
-            this.amir = false;
+            this.mouseOver = false;
             // This call is required by the Windows Form Designer.
             InitializeComponent();
         }
@@ -38,22 +38,22 @@ namespace ToolbarButton
         }
         void GoodButton_MouseLeave(object sender, EventArgs e)
         {
-            this.amir = false;
+            this.mouseOver = false;
             this.Refresh();
         }
         void GoodButton_MouseEnter(object sender, EventArgs e)
         {
-            this.amir = true;
-            // Refresh repaints at once, so Paint sees the new amir value immediately instead of
+            this.mouseOver = true;
+            // Refresh repaints at once, so Paint sees the new mouseOver value immediately instead of
             // waiting for a later invalidation.
             this.Refresh();
         }
         void GoodButton_Paint(object sender, PaintEventArgs e)
         {
             Graphics g = e.Graphics;
-            // amir is true only between MouseEnter and MouseLeave, so the blue border and
+            // mouseOver is true only between MouseEnter and MouseLeave, so the blue border and
             // background show only while the pointer is over the control.
-            if (amir)//mouse entered
+            if (mouseOver)//mouse entered
             {
                 ControlPaint.DrawBorder(g, this.ClientRectangle, Color.FromArgb(49, 106, 197), ButtonBorderStyle.Solid);
                 this.BackColor = Color.FromArgb(193, 210, 238);
