@@ -34,7 +34,7 @@ Public Class frmLiveUpdate
     Private _sInstallPath As String
     Private _sPassword As String
     Private _sEncrypted As String
-    Private FierstPaint As Boolean = True
+    Private FirstPaint As Boolean = True
 
     Private Sub frmLiveUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
@@ -190,24 +190,24 @@ Public Class frmLiveUpdate
 
         ProgressBar1.Maximum = _iContentLength
 
-        Dim oZipEntiry As ZipEntry
+        Dim oZipEntry As ZipEntry
         Dim oZipFile As ICSharpCode.SharpZipLib.Zip.ZipFile = New ICSharpCode.SharpZipLib.Zip.ZipFile(sFilePath)
 
         Try
-            For Each oZipEntiry In oZipFile
+            For Each oZipEntry In oZipFile
 
-                If oZipEntiry.IsDirectory Then
+                If oZipEntry.IsDirectory Then
                     ' if there is a directory we do not need it.
                 Else
                     'for files we need to.
                     Dim oStream As System.IO.Stream
                     Dim sTempFilePath As String
 
-                    oStream = oZipFile.GetInputStream(oZipEntiry)
-                    sTempFilePath = sInstallPath + "\" + oZipEntiry.Name.ToString().Replace("/", "\")
+                    oStream = oZipFile.GetInputStream(oZipEntry)
+                    sTempFilePath = sInstallPath + "\" + oZipEntry.Name.ToString().Replace("/", "\")
 
                     If IsInsideFolder(sTempFilePath, sInstallPath) Then
-                        MakeFolders(oZipEntiry.Name, sInstallPath)
+                        MakeFolders(oZipEntry.Name, sInstallPath)
                         Dim lFileSize As Long = MakeFile(oStream, sTempFilePath)
 
                         If _iContentLength > ProgressBar1.Value + lFileSize Then
@@ -298,7 +298,7 @@ Public Class frmLiveUpdate
         _oWebClient = New WebClient
         _oStream = _oWebClient.OpenRead(sUrl)
         _oFile = New FileStream(sFilePath, FileMode.Create)
-        _oStream.BeginRead(_DataBuffer, 0, 8192, AddressOf AsynDownload, Nothing)
+        _oStream.BeginRead(_DataBuffer, 0, _DataBuffer.Length, AddressOf AsynDownload, Nothing)
 
     End Sub
 
@@ -331,12 +331,10 @@ Public Class frmLiveUpdate
             _oFile.Write(_DataBuffer, 0, iBytes)
 
             'execute further avalbytes at ProgressBar1.UI thread
-            Dim oParamters As Object()
-            oParamters = New Object() {_iTotalBytes}
-            Me.Invoke(New BarInvoker(AddressOf DisplayBar), oParamters)
+            Me.Invoke(New BarInvoker(AddressOf DisplayBar), New Object() {_iTotalBytes})
 
             'Begin next read
-            _oStream.BeginRead(_DataBuffer, 0, 8192, AddressOf AsynDownload, Nothing)
+            _oStream.BeginRead(_DataBuffer, 0, _DataBuffer.Length, AddressOf AsynDownload, Nothing)
         Catch ex As Exception
             _oStream.Close()
             _oFile.Close()
@@ -346,7 +344,7 @@ Public Class frmLiveUpdate
     End Sub
 
 
-    Private Delegate Sub BarInvoker(ByVal KbCount As Integer)
+    Private Delegate Sub BarInvoker(ByVal byteCount As Integer)
     Private Sub DisplayBar(ByVal byteCount As Integer)
         If ProgressBar1.Maximum > byteCount \ 1024 Then
             ProgressBar1.Value = byteCount \ 1024
@@ -437,8 +435,8 @@ Public Class frmLiveUpdate
     End Sub
 
     Private Sub frmLiveUpdate_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
-        If Not FierstPaint Then Exit Sub
-        FierstPaint = False
+        If Not FirstPaint Then Exit Sub
+        FirstPaint = False
         Application.DoEvents()
         _sDownloadUrl = ""
         Label1.Text = "Updating..."
